@@ -1,8 +1,8 @@
 ' Stand-in for the Windows Media Player ActiveX control (AxWMPLib.AxWindowsMediaPlayer), which
-' cannot be had outside Windows: it plays nothing, it keeps the address it is given and shows it.
+' cannot be had outside Windows: it plays nothing; a label, it keeps the address it is given and shows it.
 Namespace AxWMPLib
     Public Class AxWindowsMediaPlayer
-        Inherits System.Windows.Forms.Control
+        Inherits System.Windows.Forms.Label
         Implements System.ComponentModel.ISupportInitialize
 
         Public Property OcxState As System.Windows.Forms.AxHost.State
