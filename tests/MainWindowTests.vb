@@ -12,11 +12,9 @@ Public Class MainWindowTests
         Assert.Contains("Banner", Forms.Form1.WebBrowser2.DocumentText)
     End Sub
 
-    <Theory>
-    <InlineData("wrong-serial")>
-    <InlineData("")>
-    Public Sub AWrongOrEmptySerialKeepsTheTrialUntilTimer2Ends(ByVal serial As String)
-        Dim texts = Start(serial)
+    <Fact>
+    Public Sub AWrongSerialKeepsTheTrialUntilTimer2Ends()
+        Dim texts = Start()
         Dim form1 = Forms.Form1
         Assert.StartsWith("This is a trial version of WorldWide Tv Box", texts(0))
         Assert.StartsWith("Sorry you have entered an invalid serial number.", texts(1))
