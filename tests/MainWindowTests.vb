@@ -96,18 +96,15 @@ Public Class MainWindowTests
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\WorldWide Tv Box", False)
     End Sub
 
-    ' Mono's shell execute never reaches xdg-open: it only runs a program found at the address
-    ' itself, as a path under the working folder or PATH. So a program placed at the address, in a
-    ' folder put first on PATH, records that it was opened.
+    ' xdg-open, with no desktop running, hands the address to the command BROWSER names; here one
+    ' that records it.
     Private Function Opened(ByVal handler As String, ByVal address As String, Optional ByVal e As EventArgs = Nothing) As Boolean
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        Dim program As String = IO.Path.Combine(folder, address.Replace("//", "/"))
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(program))
-        IO.File.WriteAllText(program, "#!/bin/sh" & vbLf & "touch ""$0.opened""" & vbLf)
-        Process.Start("chmod", "+x " & program).WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim record As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(record, "echo ""$1"" >> ""$0.opened""" & vbLf)
+        Environment.SetEnvironmentVariable("BROWSER", "sh " & record)
         Handle(Forms.Form1, handler, e)
-        Return Pump(Function() IO.File.Exists(program & ".opened"))
+        Return Pump(Function() IO.File.Exists(record & ".opened") AndAlso IO.File.ReadAllText(record & ".opened") = address & vbLf) _
+            AndAlso Forms.Form1.Visible
     End Function
 
     <Fact>
