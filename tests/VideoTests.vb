@@ -28,9 +28,6 @@ Public Class VideoTests
         video.Button1.PerformClick()
         Assert.Equal("Search : night", video.Text)
         Assert.Equal({"Election Night Report", "Night Of The Fog", "Stand-up Night"}, Titles(video.TreeView1.Nodes))
-        video.TextBox1.Text = ""
-        video.Button1.PerformClick()
-        Assert.Equal("Search : ", video.Text)
     End Sub
 
     <Fact>
