@@ -124,7 +124,7 @@ Public Class YT_Video
         Dim str As String = "http://gdata.youtube.com/feeds/api/"
 
         If vtype = "search" Then
-            str &= "videos?vq=%22" & vsearch & "%22"
+            str &= "videos?vq=%22" & Uri.EscapeDataString(vsearch) & "%22"
 
         ElseIf vtype = "catsearch" Then
             str &= "videos/-/" & vsearch.Replace(" ", "/")
@@ -140,33 +140,36 @@ Public Class YT_Video
         ' fails, the list stays empty and the exception reaches the caller.
         TreeView1.Nodes.Clear()
 
-        While textReader.Read
-            If textReader.Name = "media:group" Then
-                textReader.Read()
-                Dim node As String = textReader.ReadElementString()
+        Try
+            While textReader.Read
+                If textReader.Name = "media:group" And textReader.NodeType = XmlNodeType.Element Then
+                    textReader.Read()
+                    Dim node As String = textReader.ReadElementString()
 
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
-                textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
+                    textReader.Read()
 
-                textReader.MoveToFirstAttribute()
-                Dim code As String = textReader.Value
+                    textReader.MoveToFirstAttribute()
+                    Dim code As String = textReader.Value
 
-                ' Titles of zero or one character are dropped, so their codes are discarded too.
-                If node.Length > 1 Then
-                    Dim aNode As TreeNode = TreeView1.Nodes.Add(node)
-                    aNode.Tag = code
+                    ' Titles of zero or one character are dropped, so their codes are discarded too.
+                    If node.Length > 1 Then
+                        Dim aNode As TreeNode = TreeView1.Nodes.Add(node)
+                        aNode.Tag = code
+                    End If
                 End If
-            End If
-        End While
-        textReader.Close()
+            End While
+        Finally
+            textReader.Close()
+        End Try
         ' Sorting happens after all nodes are added, so the list shows titles alphabetically, not
         ' in feed order.
         TreeView1.Sort()

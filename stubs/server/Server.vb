@@ -72,8 +72,7 @@ Module Server
             Return "<html><body>Not found</body></html>"
         End If
         ' The reader takes the element after <media:group> as the title, then the element ten
-        ' nodes further as the player; after </media:group> it reads one more element's text, so
-        ' each group is followed by an empty element, and no whitespace stands between nodes.
+        ' nodes further as the player, so no whitespace stands between nodes.
         Dim atom As New StringBuilder("<?xml version=""1.0"" encoding=""UTF-8""?>" & _
             "<feed xmlns=""http://www.w3.org/2005/Atom"" xmlns:media=""http://search.yahoo.com/mrss/"" " & _
             "xmlns:yt=""http://gdata.youtube.com/schemas/2007"" xmlns:gd=""http://schemas.google.com/g/2005"">" & _
@@ -83,13 +82,13 @@ Module Server
             atom.Append("<entry><id>" & code & "</id><published>2008-06-01T00:00:00.000Z</published>" & _
                 "<title type=""text"">" & title & "</title><link rel=""alternate"" href=""" & code & """/>" & _
                 "<author><name>videos</name></author>" & _
+                "<yt:statistics viewCount=""" & v(3) & """ favoriteCount=""" & v(5) & """/>" & _
+                "<gd:rating average=""" & v(4) & """ max=""5"" min=""1""/>" & _
                 "<media:group><media:title type=""plain"">" & title & "</media:title>" & _
                 "<media:category label=""" & WebUtility.HtmlEncode(v(2)) & """>" & WebUtility.HtmlEncode(v(2)) & "</media:category>" & _
                 "<media:description type=""plain"">" & title & "</media:description>" & _
                 "<media:keywords>" & WebUtility.HtmlEncode(v(2)) & "</media:keywords><yt:duration seconds=""120""/>" & _
-                "<media:player url=""" & code & """/></media:group>" & _
-                "<yt:statistics viewCount=""" & v(3) & """ favoriteCount=""" & v(5) & """/>" & _
-                "<gd:rating average=""" & v(4) & """ max=""5"" min=""1""/></entry>")
+                "<media:player url=""" & code & """/></media:group></entry>")
         Next
         Return atom.Append("</feed>").ToString()
     End Function
