@@ -142,11 +142,11 @@ Public Class Form1
 
 
     Private Sub AddSelectedTrackToFavesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSelectedTrackToFavesToolStripMenuItem.Click
+        Dim reg As Microsoft.Win32.RegistryKey = Nothing
         Try
             ' With no selected node this throws, and the catch shows the select-a-channel message.
             If TreeView1.SelectedNode.Text.Length > 1 Then
 
-                Dim reg As Microsoft.Win32.RegistryKey
                 reg = My.Computer.Registry.CurrentUser.CreateSubKey("Software\" + appname + "\Faves\", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
 
                 ' Writes only when the stored URL differs, so re-adding the same channel does
@@ -165,7 +165,7 @@ Public Class Form1
             MsgBox("You must select a channel before you can" & vbCrLf & _
                 "add it to faves")
         Finally
-
+            If reg IsNot Nothing Then reg.Close()
         End Try
 
 
@@ -174,7 +174,7 @@ Public Class Form1
 
     Private Sub RemoveSelectedFromFavesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveSelectedFromFavesToolStripMenuItem.Click
 
-        Dim reg As Microsoft.Win32.RegistryKey
+        Dim reg As Microsoft.Win32.RegistryKey = Nothing
         Try
             If TreeView1.SelectedNode.Text.Length > 1 Then
 
@@ -194,6 +194,8 @@ Public Class Form1
         Catch ex As Exception
             MsgBox("You must select a faves channel before you can" & vbCrLf & _
                 "delete it from faves")
+        Finally
+            If reg IsNot Nothing Then reg.Close()
 
         End Try
 
@@ -222,6 +224,7 @@ Public Class Form1
                 ' Keeps the window responsive while a long faves list is added.
                 Application.DoEvents()
             Next
+            reg.Close()
 
 
         Catch ex As Exception
