@@ -75,15 +75,13 @@ Module Server
         ' nodes further as the player, so no whitespace stands between nodes.
         Dim atom As New StringBuilder("<?xml version=""1.0"" encoding=""UTF-8""?>" & _
             "<feed xmlns=""http://www.w3.org/2005/Atom"" xmlns:media=""http://search.yahoo.com/mrss/"" " & _
-            "xmlns:yt=""http://gdata.youtube.com/schemas/2007"" xmlns:gd=""http://schemas.google.com/g/2005"">" & _
+            "xmlns:yt=""http://gdata.youtube.com/schemas/2007"">" & _
             "<id>http://gdata.youtube.com/feeds/api/" & WebUtility.HtmlEncode(name) & "</id><title>Videos</title>")
         For Each v As String() In videos
             Dim code As String = WebUtility.HtmlEncode(v(0)), title As String = WebUtility.HtmlEncode(v(1))
             atom.Append("<entry><id>" & code & "</id><published>2008-06-01T00:00:00.000Z</published>" & _
                 "<title type=""text"">" & title & "</title><link rel=""alternate"" href=""" & code & """/>" & _
                 "<author><name>videos</name></author>" & _
-                "<yt:statistics viewCount=""" & v(3) & """ favoriteCount=""" & v(5) & """/>" & _
-                "<gd:rating average=""" & v(4) & """ max=""5"" min=""1""/>" & _
                 "<media:group><media:title type=""plain"">" & title & "</media:title>" & _
                 "<media:category label=""" & WebUtility.HtmlEncode(v(2)) & """>" & WebUtility.HtmlEncode(v(2)) & "</media:category>" & _
                 "<media:description type=""plain"">" & title & "</media:description>" & _
