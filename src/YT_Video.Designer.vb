@@ -28,7 +28,7 @@ Partial Class YT_Video
         Me.Button1 = New System.Windows.Forms.Button()
         Me.TreeView1 = New System.Windows.Forms.TreeView()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GeneralVideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AnimationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AutosVehiclesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ComedyToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -38,7 +38,7 @@ Partial Class YT_Video
         Me.NewsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PetsAnimalsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SportsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StuntsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.MostViewedVideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TopRatedVideosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -113,19 +113,19 @@ Partial Class YT_Video
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.SystemColors.Control
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.MoviesToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GeneralVideosToolStripMenuItem, Me.MoviesToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(694, 24)
         Me.MenuStrip1.TabIndex = 19
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'ToolStripMenuItem1
+        'GeneralVideosToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AnimationToolStripMenuItem, Me.AutosVehiclesToolStripMenuItem, Me.ComedyToolStripMenuItem1, Me.EntertainmentToolStripMenuItem1, Me.HomeVideoToolStripMenuItem, Me.MusicToolStripMenuItem, Me.NewsToolStripMenuItem, Me.PetsAnimalsToolStripMenuItem, Me.SportsToolStripMenuItem, Me.ToolStripMenuItem2, Me.ToolStripSeparator1, Me.MostViewedVideosToolStripMenuItem, Me.TopRatedVideosToolStripMenuItem, Me.TopFavoriteVideosToolStripMenuItem})
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(97, 20)
-        Me.ToolStripMenuItem1.Text = "General Videos"
+        Me.GeneralVideosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AnimationToolStripMenuItem, Me.AutosVehiclesToolStripMenuItem, Me.ComedyToolStripMenuItem1, Me.EntertainmentToolStripMenuItem1, Me.HomeVideoToolStripMenuItem, Me.MusicToolStripMenuItem, Me.NewsToolStripMenuItem, Me.PetsAnimalsToolStripMenuItem, Me.SportsToolStripMenuItem, Me.StuntsToolStripMenuItem, Me.ToolStripSeparator1, Me.MostViewedVideosToolStripMenuItem, Me.TopRatedVideosToolStripMenuItem, Me.TopFavoriteVideosToolStripMenuItem})
+        Me.GeneralVideosToolStripMenuItem.Name = "GeneralVideosToolStripMenuItem"
+        Me.GeneralVideosToolStripMenuItem.Size = New System.Drawing.Size(97, 20)
+        Me.GeneralVideosToolStripMenuItem.Text = "General Videos"
         '
         'AnimationToolStripMenuItem
         '
@@ -181,11 +181,11 @@ Partial Class YT_Video
         Me.SportsToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.SportsToolStripMenuItem.Text = "Sports"
         '
-        'ToolStripMenuItem2
+        'StuntsToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(180, 22)
-        Me.ToolStripMenuItem2.Text = "Stunts"
+        Me.StuntsToolStripMenuItem.Name = "StuntsToolStripMenuItem"
+        Me.StuntsToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.StuntsToolStripMenuItem.Text = "Stunts"
         '
         'ToolStripSeparator1
         '
@@ -355,7 +355,7 @@ Partial Class YT_Video
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GeneralVideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TopRatedVideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TopFavoriteVideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MostViewedVideosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -372,7 +372,7 @@ Partial Class YT_Video
     Friend WithEvents AutosVehiclesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PetsAnimalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StuntsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ActionAdventureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AnimationToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -221,9 +221,9 @@ Public Class YT_Video
         Me.Text = SportsToolStripMenuItem.Text
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub StuntsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StuntsToolStripMenuItem.Click
         GetYTFeed("Stunts", "catsearch")
-        Me.Text = ToolStripMenuItem2.Text
+        Me.Text = StuntsToolStripMenuItem.Text
     End Sub
 
     Private Sub ActionAdventureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionAdventureToolStripMenuItem.Click
