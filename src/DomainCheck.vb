@@ -7,7 +7,7 @@ Public Class DomainCheck
             Form1.wsite = "http://rebrand.tvservice.example"
         End If
     End Sub
-    Private Sub Check_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub DomainCheck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         WebBrowser1.Navigate("http://tvservice.example/customers.txt")
         While WebBrowser1.ReadyState <> WebBrowserReadyState.Complete

@@ -2,7 +2,7 @@ Public Class ExtrasForm
     Dim appname = Form1.appname
     Dim rebrandsite = Form1.rebrandsite
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ExtrasForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         WebBrowser1.IsWebBrowserContextMenuEnabled = False
         WebBrowser1.WebBrowserShortcutsEnabled = False
         If Me.Text = "Extras" Then

@@ -117,7 +117,7 @@ Public Class MainWindowTests
     Public Sub TheSiteLinkOpensTheSite()
         Start()
         Dim link = Forms.Form1.LinkLabel1.Links.Cast(Of LinkLabel.Link).Last()
-        Assert.True(Opened("LinkLabel1_LinkClicked_1", site, New LinkLabelLinkClickedEventArgs(link)))
+        Assert.True(Opened("LinkLabel1_LinkClicked", site, New LinkLabelLinkClickedEventArgs(link)))
     End Sub
 
     <Fact>
