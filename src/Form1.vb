@@ -1,10 +1,8 @@
 Public Class Form1
     Public trial As Boolean = True
-    Dim curver As String = ""
     Public wsite = "media-portal.example"
     Public appname = "WorldWide Tv Box"
     Public rebrandsite = wsite
-    Dim n As Integer
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DomainCheck.Show()
         rebrandsite = wsite
@@ -54,7 +52,6 @@ Public Class Form1
             WebBrowser2.Navigate(rebrandsite + "/banners.php")
         Catch ex As Exception
             MsgBox("Error: " & ex.Message & vbCr)
-        Finally
         End Try
 
         LinkLabel1.Text = "Powered by: " + appname + "'s Website"
@@ -178,9 +175,6 @@ Public Class Form1
         Try
             If TreeView1.SelectedNode.Text.Length > 1 Then
 
-                Dim sk As Microsoft.Win32.RegistryKey
-                sk = My.Computer.Registry.CurrentUser
-
                 reg = My.Computer.Registry.CurrentUser.OpenSubKey("Software\" + appname + "\Faves\", True)
                 ' Throws when the name is not in Faves or the key is missing, which lands in the
                 ' message below.
@@ -188,7 +182,6 @@ Public Class Form1
                 TreeView1.Nodes.Clear()
                 TreeView1.Refresh()
                 showfaves()
-                sk = Nothing
             End If
 
         Catch ex As Exception
@@ -220,7 +213,7 @@ Public Class Form1
             TreeView1.Nodes.Clear()
             TreeView1.Refresh()
             For xy = 0 To found.Length - 1
-                TreeView1.Nodes.Add(found(xy)).Tag = CType(reg.GetValue(found(xy)), Object)
+                TreeView1.Nodes.Add(found(xy)).Tag = reg.GetValue(found(xy))
                 ' Keeps the window responsive while a long faves list is added.
                 Application.DoEvents()
             Next
