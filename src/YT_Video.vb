@@ -121,20 +121,20 @@ Public Class YT_Video
     ''' </summary>
     Private Sub GetYTFeed(ByVal vsearch As String, ByVal vtype As String)
 
-        Dim str As String = "http://gdata.youtube.com/feeds/api/"
+        Dim url As String = "http://gdata.youtube.com/feeds/api/"
 
         If vtype = "search" Then
-            str &= "videos?vq=%22" & Uri.EscapeDataString(vsearch) & "%22"
+            url &= "videos?vq=%22" & Uri.EscapeDataString(vsearch) & "%22"
 
         ElseIf vtype = "catsearch" Then
-            str &= "videos/-/" & vsearch.Replace(" ", "/")
+            url &= "videos/-/" & vsearch.Replace(" ", "/")
 
         Else
-            str &= "standardfeeds/" & vtype & "?time=today"
+            url &= "standardfeeds/" & vtype & "?time=today"
 
         End If
 
-        Dim textReader As New XmlTextReader(str)
+        Dim textReader As New XmlTextReader(url)
         textReader.XmlResolver = Nothing
         ' The list is cleared before the first Read, which is what opens the URL. If the request
         ' fails, the list stays empty and the exception reaches the caller.
@@ -144,7 +144,7 @@ Public Class YT_Video
             While textReader.Read
                 If textReader.Name = "media:group" And textReader.NodeType = XmlNodeType.Element Then
                     textReader.Read()
-                    Dim node As String = textReader.ReadElementString()
+                    Dim title As String = textReader.ReadElementString()
 
                     textReader.Read()
                     textReader.Read()
@@ -161,8 +161,8 @@ Public Class YT_Video
                     Dim code As String = textReader.Value
 
                     ' Titles of zero or one character are dropped, so their codes are discarded too.
-                    If node.Length > 1 Then
-                        Dim aNode As TreeNode = TreeView1.Nodes.Add(node)
+                    If title.Length > 1 Then
+                        Dim aNode As TreeNode = TreeView1.Nodes.Add(title)
                         aNode.Tag = code
                     End If
                 End If
