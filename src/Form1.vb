@@ -55,7 +55,7 @@ Public Class Form1
         End Try
 
         LinkLabel1.Text = "Powered by: " + appname + "'s Website"
-        ' Centres the label in Panel2, e.g. 646 / 2 - 93 / 2 = 276.5, stored as 276.
+        ' Centres the label in Panel2.
         LinkLabel1.Left = Panel2.Width / 2 - LinkLabel1.Width / 2
         LinkLabel1.Links.Add(0, LinkLabel1.Text.Length, wsite)
 
